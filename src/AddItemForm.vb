@@ -78,6 +78,71 @@ Partial Friend Class AddItemForm
 	End Property
 #End Region
 
+	Private Sub AddItemForm_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+		'build the cipher table: row i holds the printable characters shifted on by i
+		For i = 0 To 94
+			For j = 32 To 126
+				CharValue = CShort(j + i)
+				If CharValue > 126 Then CharValue = CShort(CharValue - 95)
+				LUT(i, j) = Chr(CharValue)
+			Next j
+		Next i
+
+		If System.IO.File.Exists(keyfilename) Then
+			FileOpen(3, keyfilename, OpenMode.Input)
+			RegCode = LineInput(3)
+			FileClose(3)
+			If RegCode = OKCode Then LimitList = False
+		End If
+
+		'the password file used last time, else ask for one
+		If System.IO.File.Exists("C:/program files/XPass.txt") Then
+			FileOpen(2, "C:/program files/XPass.txt", OpenMode.Input)
+			LastFileKey = RTrim(LineInput(2))
+			FileClose(2)
+		End If
+		If LastFileKey = "" Then
+			CommonDialog1.ShowOpen()
+			LastFileKey = CommonDialog1.FileName
+			SaveAddressFile()
+		End If
+		Filename = LastFileKey
+		FileLbl.Text = Filename
+
+		BeginInvoke(New MethodInvoker(AddressOf WaitForPasskey))
+	End Sub
+
+	'Once the window shows: wait for the passkey, then open the file or start a new one
+	Private Sub WaitForPasskey()
+		Dim IV As Byte()
+		Dim keyg As Byte()
+
+		Do Until CorrectPasskey
+			Do Until KeyClicked
+				Application.DoEvents()
+				System.Threading.Thread.Sleep(10)
+			Loop
+			KeyClicked = False
+			ClearKey = TextBoxKey
+
+			If System.IO.File.Exists(Filename) Then
+				MakeTDESKey(keyg, IV)
+				Try
+					TDESEncryptData(Filename, TempFileName, keyg, IV, False)
+					MakeOrOpenFile()
+				Catch ex As CryptographicException
+				End Try
+			Else
+				KeyChange()
+				OKLamp.BackColor = Color.Red
+			End If
+
+			If CorrectPasskey = False Then
+				MsgBox("This passkey does not open the file, try again", MsgBoxStyle.OkOnly Or MsgBoxStyle.Exclamation, "Wrong passkey")
+			End If
+		Loop
+	End Sub
+
 	Private Sub AcceptPasskey_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles AcceptPasskey.Click, mnuChange.Click
 		Dim dummy As MsgBoxResult
 
@@ -97,6 +162,20 @@ Partial Friend Class AddItemForm
 				KeyChange()
 				Exit Sub
 			End If
+		End If
+	End Sub
+
+	'Checks the passkey against the file's; once it is accepted, takes a new one
+	Private Sub KeyChange()
+		If ChangeFlag = False Then
+			CorrectPasskey = (TextBoxKey = ClearKey)
+			If CorrectPasskey Then
+				ChangeFlag = True
+				mnuChange.Visible = True
+			End If
+		Else
+			ClearKey = KeyBox.Text
+			FileChangedFlag = True
 		End If
 	End Sub
 
@@ -412,26 +491,10 @@ Partial Friend Class AddItemForm
 
 				Dim IV As Byte()
 				Dim keyg As Byte()
-				Dim KeyIn As Byte()
-				Dim KeyT As Byte()
-				Dim HashObj As SHA1Managed
 
 				FileClose(1)
 				'encrypt with 3DES!!!
-				ReDim IV(23)
-				ReDim keyg(23)
-				ReDim KeyIn(ClearKey.Length)
-				HashObj = New SHA1Managed
-
-				KeyIn = System.Text.Encoding.ASCII.GetBytes((ClearKey))
-				KeyT = HashObj.ComputeHash(KeyIn)
-				ReDim Preserve KeyT(23)
-				keyg = KeyT
-				IV = KeyT
-				Dim x As Int32
-				For x = 0 To 22
-					IV(x) = CByte(IV(x + 1) Xor IV(x))
-				Next x
+				MakeTDESKey(keyg, IV)
 
 				TDESEncryptData(TempFileName, Filename, keyg, IV, True)
 				MsgBox("File encryption with 3DES successful", MsgBoxStyle.OkOnly Or MsgBoxStyle.Information, "NetXPasswords Security")
@@ -513,6 +576,28 @@ Partial Friend Class AddItemForm
 		Help.ShowHelp(Me, HelpFile)
 	End Sub
 
+	'3DES key and IV, made from the passkey
+	Private Sub MakeTDESKey(ByRef keyg As Byte(), ByRef IV As Byte())
+		Dim KeyIn As Byte()
+		Dim KeyT As Byte()
+		Dim HashObj As SHA1Managed
+
+		ReDim IV(23)
+		ReDim keyg(23)
+		ReDim KeyIn(ClearKey.Length)
+		HashObj = New SHA1Managed
+
+		KeyIn = System.Text.Encoding.ASCII.GetBytes((ClearKey))
+		KeyT = HashObj.ComputeHash(KeyIn)
+		ReDim Preserve KeyT(23)
+		keyg = KeyT
+		IV = KeyT
+		Dim x As Int32
+		For x = 0 To 22
+			IV(x) = CByte(IV(x + 1) Xor IV(x))
+		Next x
+	End Sub
+
 	'3DES data encrypt routine
 	Private Shared Sub TDESEncryptData(ByVal inName As String, ByVal outName As String, ByVal tdesKey As Byte(), ByVal tdesIV As Byte(), ByVal WhichWay As Boolean)
 		' Create the file streams to handle the input and output files.    
@@ -553,7 +638,13 @@ Partial Friend Class AddItemForm
 				tdesdecrypt.Write(bin, 0, len)
 				rdlen = rdlen + len
 			Loop
-			tdesdecrypt.Close()
+			Try
+				tdesdecrypt.Close()
+			Finally
+				'a wrong key throws here: let go of both files all the same
+				fin.Close()
+				fout.Close()
+			End Try
 		End If
 
 		fin.Close()
