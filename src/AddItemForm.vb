@@ -281,12 +281,14 @@ Partial Friend Class AddItemForm
 	End Sub
 
 	Private Sub DelItem_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DelItem.Click
+		Dim j As Short
 
 		If ComBox1_0.SelectedIndex > -1 And DeleteLockChk.CheckState = System.Windows.Forms.CheckState.Unchecked Then
-			ComBox1_0.Items.RemoveAt(ComBox1_0.SelectedIndex)
-			ComBox1_1.Items.RemoveAt(ComBox1_1.SelectedIndex)
-			ComBox1_2.Items.RemoveAt(ComBox1_2.SelectedIndex)
-			ComBox1_3.Items.RemoveAt(ComBox1_3.SelectedIndex)
+			j = CShort(ComBox1_0.SelectedIndex)
+			ComBox1_0.Items.RemoveAt(j)
+			ComBox1_1.Items.RemoveAt(j)
+			ComBox1_2.Items.RemoveAt(j)
+			ComBox1_3.Items.RemoveAt(j)
 			FileChangedFlag = True
 			ComBox1_0.Text = ""
 			ComBox1_1.Text = ""

@@ -98,6 +98,19 @@ Public Class FormTests
 	End Sub
 
 	<Fact>
+	Public Sub EraseItemRemovesThePickedRowFromAllFourBoxesUnlessLocked()
+		NewList("a", "b", "c")
+		Run.Form.ComBox1_0.SelectedIndex = 1
+		Run.Form.DelItem.PerformClick()
+		Assert.Equal(3, Run.Rows().Length)
+		Run.Form.DeleteLockChk.CheckState = CheckState.Unchecked
+		Run.Form.ComBox1_0.SelectedIndex = 1
+		Run.Form.DelItem.PerformClick()
+		Assert.Equal({"a|a user|a pw|a note", "c|c user|c pw|c note"}, Run.Rows())
+		Assert.Equal("2 Items", Run.Form.lblCount.Text)
+	End Sub
+
+	<Fact>
 	Public Sub PokePutsThatFieldOfThePickedRowOnTheClipboard()
 		NewList("b", "a")
 		Run.Form.ComBox1_0.SelectedIndex = 1
