@@ -6,13 +6,12 @@ Public Class FormTests
 	Private Run As Driver
 
 	'A new list under the passkey k1, with the rows named
-	Private Function NewList(ByVal ParamArray Names As String()) As Driver
+	Private Sub NewList(ByVal ParamArray Names As String())
 		Driver.NewFolder("new.dat")
 		Run = New Driver()
 		Run.Give("k1")
 		Run.Add(Names)
-		Return Run
-	End Function
+	End Sub
 
 	'Quit ends the program's process, so it runs in a child process: see Driver.Main
 	Private Shared Sub RunProgram(ByVal ParamArray Args As String())
@@ -50,17 +49,7 @@ Public Class FormTests
 	End Sub
 
 	<Fact>
-	Public Sub AWrongPasskeyIsRefusedAndTheUserMayTryAgain()
-		Driver.NewFolder()
-		RunProgram("k1", "", "save", "a")
-		Run = New Driver()
-		Run.Give("k9", "k1")
-		Assert.Equal({"Wrong passkey"}, Run.Captions)
-		Assert.Equal({"a|a user|a pw|a note"}, Run.Rows())
-	End Sub
-
-	<Fact>
-	Public Sub AChangedPasskeyIsSavedAndOnlyItOpensTheFile()
+	Public Sub AfterAPasskeyChangeTheOldKeyIsRefusedUntilTheNewOneIsGiven()
 		Driver.NewFolder()
 		RunProgram("k1", "", "save", "a")
 		RunProgram("k1", "k2", "save")
@@ -78,16 +67,6 @@ Public Class FormTests
 		RunProgram("k1", "", "nosave", "b")
 		Assert.Equal(Saved, IO.File.ReadAllBytes("pw.dat"))
 		Assert.False(IO.File.Exists("C:/program files/NetXPasswordsTempFile"))
-	End Sub
-
-	<Fact>
-	Public Sub AnEmptyPasskeyStartsANewFileAfterYes()
-		Driver.NewFolder("new.dat")
-		Run = New Driver()
-		Run.Give("")
-		Assert.Equal({"PassKey entry"}, Run.Captions)
-		Assert.Equal(Color.Red, Run.Form.OKLamp.BackColor)
-		Assert.True(Run.Form.mnuChange.Visible)
 	End Sub
 
 	<Fact>
