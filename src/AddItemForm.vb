@@ -154,6 +154,8 @@ Partial Friend Class AddItemForm
 				KeyClicked = True
 			End If
 
+		ElseIf KeyBox.Text = "" Or KeyBox.Text Like "*[! -~]*" Then
+			MsgBox("A passkey is one or more of the keyboard's plain characters: no accented letters or tabs", MsgBoxStyle.OkOnly Or MsgBoxStyle.Exclamation, "PassKey entry")
 		Else
 			If ChangeFlag = False Then
 				TextBoxKey = KeyBox.Text
@@ -221,6 +223,8 @@ Partial Friend Class AddItemForm
 
 		If LimitList AndAlso ComBox1_0.Items.Count >= 6 Then
 			MsgBox("In the free version you can only have 6 items in your list " & vbCrLf & "See Help for payment options", MsgBoxStyle.OkOnly, "Registration required")
+		ElseIf ComBox1_0.Text & ComBox1_1.Text & ComBox1_2.Text & ComBox1_3.Text Like "*[! -~]*" Then
+			MsgBox("Only the keyboard's plain characters can be kept in the file: no accented letters or tabs", MsgBoxStyle.OkOnly Or MsgBoxStyle.Exclamation, "Item entry")
 		Else
 
 

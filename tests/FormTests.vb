@@ -41,11 +41,11 @@ Public Class FormTests
 	End Sub
 
 	<Fact>
-	Public Sub AddItem_SortsRowsAndRefusesTheSeventhInTheFreeVersion()
-		NewList("f", "c", "a", "e", "b", "d", "g")
+	Public Sub AddItem_SortsRowsAndRefusesAccentsAndTheSeventhInTheFreeVersion()
+		NewList("f", "c", "café", "a", "e", "b", "d", "g")
 		Assert.Equal({"a|a user|a pw|a note", "b|b user|b pw|b note", "c|c user|c pw|c note", "d|d user|d pw|d note", "e|e user|e pw|e note", "f|f user|f pw|f note"}, Run.Rows())
 		Assert.Equal("6 Items", Run.Form.lblCount.Text)
-		Assert.Equal({"Registration required"}, Run.Captions)
+		Assert.Equal({"Item entry", "Registration required"}, Run.Captions)
 	End Sub
 
 	<Fact>
@@ -57,6 +57,9 @@ Public Class FormTests
 		Run.Give("k1", "k2")
 		Assert.Equal({"Wrong passkey"}, Run.Captions)
 		Assert.Equal({"a|a user|a pw|a note"}, Run.Rows())
+		Run.Form.KeyBox.Text = ""
+		Run.Form.mnuChange.PerformClick()
+		Assert.Equal({"Wrong passkey", "PassKey entry"}, Run.Captions)
 	End Sub
 
 	<Fact>
