@@ -131,6 +131,12 @@ Partial Friend Class AddItemForm
 					TDESEncryptData(Filename, TempFileName, keyg, IV, False)
 					MakeOrOpenFile()
 				Catch ex As CryptographicException
+					'a wrong key can also get through 3DES: MakeOrOpenFile then meets garbage
+					'outside the cipher table, or a first line too short to unquote
+				Catch ex As IndexOutOfRangeException
+				Catch ex As ArgumentException
+				Finally
+					FileClose(1)
 				End Try
 			Else
 				KeyChange()

@@ -54,12 +54,13 @@ Public Class FormTests
 		RunProgram("k1", "", "save", "a")
 		RunProgram("k1", "k2", "save")
 		Run = New Driver()
-		Run.Give("k1", "k2")
-		Assert.Equal({"Wrong passkey"}, Run.Captions)
+		'k151 is a wrong key that this file's 3DES padding lets through
+		Run.Give("k1", "k151", "k2")
+		Assert.Equal({"Wrong passkey", "Wrong passkey"}, Run.Captions)
 		Assert.Equal({"a|a user|a pw|a note"}, Run.Rows())
 		Run.Form.KeyBox.Text = ""
 		Run.Form.mnuChange.PerformClick()
-		Assert.Equal({"Wrong passkey", "PassKey entry"}, Run.Captions)
+		Assert.Equal({"Wrong passkey", "Wrong passkey", "PassKey entry"}, Run.Captions)
 	End Sub
 
 	<Fact>
