@@ -104,6 +104,8 @@ Partial Friend Class AddItemForm
 		If LastFileKey = "" Then
 			CommonDialog1.ShowOpen()
 			LastFileKey = CommonDialog1.FileName
+			'no file chosen: there is nowhere to keep the list
+			If LastFileKey = "" Then End
 			SaveAddressFile()
 		End If
 		Filename = LastFileKey

@@ -6,6 +6,7 @@ Friend Class Driver
 	Public Form As New AddItemForm
 	Public Captions As New List(Of String)
 	Private Keys As New Queue(Of String)
+	Private Shared Cancel As Boolean
 
 	'A new working folder holding C:/program files, where XPass.txt names Remembered, if given
 	Public Shared Sub NewFolder(Optional ByVal Remembered As String = Nothing)
@@ -55,7 +56,7 @@ Friend Class Driver
 			If Not TypeOf Open Is AddItemForm AndAlso Open.Visible Then
 				Captions.Add(Open.Text)
 				If TypeOf Open.ActiveControl Is ComboBox Then Open.ActiveControl.Text = "pw.dat"
-				Open.AcceptButton.PerformClick()
+				If Cancel Then Open.CancelButton.PerformClick() Else Open.AcceptButton.PerformClick()
 				Exit Sub
 			End If
 		Next
@@ -63,8 +64,9 @@ Friend Class Driver
 	End Sub
 
 	'The program in a child process, as Quit ends it. Args: the passkey; a new passkey or "";
-	'"nosave" to tick Do Not Save; the rows to add
+	'"nosave" to tick Do Not Save; the rows to add. No Args: cancel the open dialog
 	Public Shared Sub Main(ByVal Args As String())
+		Cancel = (Args.Length = 0)
 		Dim Run As New Driver()
 		Run.Give(Args(0))
 		Run.Add(Args.Skip(3).ToArray())

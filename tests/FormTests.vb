@@ -29,6 +29,8 @@ Public Class FormTests
 	<Fact>
 	Public Sub QuitSavesTheListAndTheNextStartFindsAndOpensIt()
 		Driver.NewFolder()
+		RunProgram()
+		Assert.False(IO.File.Exists("C:/program files/XPass.txt"))
 		RunProgram("", "", "save", "b", "a")
 		Assert.True(IO.File.Exists("pw.dat"))
 		Assert.False(IO.File.Exists("C:/program files/NetXPasswordsTempFile"))
