@@ -24,7 +24,6 @@ Partial Friend Class AddItemForm
 	Dim Filename As String
 	Dim TempFileName As String = "C:/program files/NetXPasswordsTempFile"
 	Dim LastFileName As String
-	Dim LastFileKey As String
 	Dim OldWidth As Short
 	Dim OldHeight As Short
 	Dim RegCode As String
@@ -98,17 +97,17 @@ Partial Friend Class AddItemForm
 		'the password file used last time, else ask for one
 		If System.IO.File.Exists("C:/program files/XPass.txt") Then
 			FileOpen(2, "C:/program files/XPass.txt", OpenMode.Input)
-			LastFileKey = RTrim(LineInput(2))
+			LastFileName = RTrim(LineInput(2))
 			FileClose(2)
 		End If
-		If LastFileKey = "" Then
+		If LastFileName = "" Then
 			CommonDialog1.ShowOpen()
-			LastFileKey = CommonDialog1.FileName
+			LastFileName = CommonDialog1.FileName
 			'no file chosen: there is nowhere to keep the list
-			If LastFileKey = "" Then End
+			If LastFileName = "" Then End
 			SaveAddressFile()
 		End If
-		Filename = LastFileKey
+		Filename = LastFileName
 		FileLbl.Text = Filename
 
 		BeginInvoke(New MethodInvoker(AddressOf WaitForPasskey))
@@ -552,7 +551,7 @@ Partial Friend Class AddItemForm
 
 	Private Sub SaveAddressFile()
 		FileOpen(2, "C:\program files\XPass.txt", OpenMode.Output)
-		Print(2, LastFileKey, vbNewLine, "BEWARE: This file is required by NetXPasswords - do not modify or delete")
+		Print(2, LastFileName, vbNewLine, "BEWARE: This file is required by NetXPasswords - do not modify or delete")
 		FileClose(2)
 
 	End Sub
