@@ -151,12 +151,8 @@ Partial Friend Class AddItemForm
 	End Sub
 
 	Private Sub AcceptPasskey_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles AcceptPasskey.Click, mnuChange.Click
-		Dim dummy As MsgBoxResult
-
-
 		If ((KeyBox.Text = "" Or String.Compare(KeyBox.Text, "Enter your passkey", True) = 0) And ChangeFlag = False) Then
-			dummy = MsgBox("You have not entered a key, click 'YES' to start a new file 'NO' to return and enter a key", MsgBoxStyle.YesNo, "PassKey entry")
-			If dummy = MsgBoxResult.Yes Then
+			If MsgBox("You have not entered a key, click 'YES' to start a new file 'NO' to return and enter a key", MsgBoxStyle.YesNo, "PassKey entry") = MsgBoxResult.Yes Then
 				TextBoxKey = "ABCD"
 				KeyClicked = True
 			End If
