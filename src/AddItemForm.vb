@@ -81,7 +81,7 @@ Partial Friend Class AddItemForm
 		'build the cipher table: row i holds the printable characters shifted on by i
 		For i = 0 To 94
 			For j = 32 To 126
-				CharValue = CShort(j + i)
+				CharValue = j + i
 				If CharValue > 126 Then CharValue = CShort(CharValue - 95)
 				LUT(i, j) = Chr(CharValue)
 			Next j
@@ -219,7 +219,7 @@ Partial Friend Class AddItemForm
 		End If
 
 		FileClose(1)
-		lblCount.Text = CStr(ComBox1_0.Items.Count) & " Items"
+		lblCount.Text = ComBox1_0.Items.Count & " Items"
 	End Sub
 
 	Private Sub AddItem_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles AddItem.Click
@@ -249,7 +249,7 @@ Partial Friend Class AddItemForm
 				Sort()
 			End If
 
-			lblCount.Text = CStr(ComBox1_0.Items.Count) & " Items"
+			lblCount.Text = ComBox1_0.Items.Count & " Items"
 		End If
 	End Sub
 
@@ -303,7 +303,7 @@ Partial Friend Class AddItemForm
 			ComBox1_3.Text = ""
 		End If
 
-		lblCount.Text = CStr(ComBox1_0.Items.Count) & " Items"
+		lblCount.Text = ComBox1_0.Items.Count & " Items"
 	End Sub
 
 	Private Sub ComBox1_0_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ComBox1_0.SelectedIndexChanged
@@ -536,8 +536,8 @@ Partial Friend Class AddItemForm
 
 		Else
 			Me.Tag = 0
-			Me.Width = CInt(OldWidth)
-			Me.Height = CInt(OldHeight)
+			Me.Width = OldWidth
+			Me.Height = OldHeight
 			lblShrinkUnderline.BackColor = Me.BackColor
 			mnuShrink.Text = "Shrink"
 			Me.Opacity = 1
@@ -596,14 +596,14 @@ Partial Friend Class AddItemForm
 		ReDim KeyIn(ClearKey.Length)
 		HashObj = New SHA1Managed
 
-		KeyIn = System.Text.Encoding.ASCII.GetBytes((ClearKey))
+		KeyIn = System.Text.Encoding.ASCII.GetBytes(ClearKey)
 		KeyT = HashObj.ComputeHash(KeyIn)
 		ReDim Preserve KeyT(23)
 		keyg = KeyT
 		IV = KeyT
 		Dim x As Int32
 		For x = 0 To 22
-			IV(x) = CByte(IV(x + 1) Xor IV(x))
+			IV(x) = IV(x + 1) Xor IV(x)
 		Next x
 	End Sub
 
