@@ -189,7 +189,6 @@ Partial Friend Class AddItemForm
 		OKLamp.BackColor = Color.Yellow
 
 		'get test message to get password for the hed
-		i = 1
 		Key = LineInput(1)
 		Key = Mid(Key, 2, Len(Key) - 2)
 		decrypt(Key, "kaHopmm8MbpPqabc", ClearKey)
@@ -591,9 +590,6 @@ Partial Friend Class AddItemForm
 		Dim KeyT As Byte()
 		Dim HashObj As SHA1Managed
 
-		ReDim IV(23)
-		ReDim keyg(23)
-		ReDim KeyIn(ClearKey.Length)
 		HashObj = New SHA1Managed
 
 		KeyIn = System.Text.Encoding.ASCII.GetBytes(ClearKey)
